@@ -1,0 +1,31 @@
+Module Utility
+    ''' <summary>
+    ''' Appends to ArgList without clearing it; element 0 is the program path until removed. Returns
+    ''' that path only when ReturnExecutionPath is set, otherwise Nothing.
+    ''' </summary>
+    Function GetCommandLineArgsAsList(ByVal ArgList As List(Of String), _
+                                      Optional ByVal RemoveExecutionPath As Boolean = False, _
+                                      Optional ByVal ReturnExecutionPath As Boolean = False) As String
+        Dim CmdLine As String = System.Environment.CommandLine
+        ArgList.AddRange(System.Environment.GetCommandLineArgs())
+        CmdLine = ArgList(0)
+        If RemoveExecutionPath Then ArgList.RemoveAt(0)
+        Return If(ReturnExecutionPath, CmdLine, Nothing)
+    End Function
+    ''' <summary>
+    ''' Rewrites List in place. Items with spaces are wrapped in single quotes so PowerShell keeps
+    ''' them as one token. A trailing double quote is dropped because a quoted path ending in \"
+    ''' leaves a literal quote in the parsed argument. The result ends with a space.
+    ''' </summary>
+    Function ConvertArgsListToString(ByRef List As List(Of String)) As String
+        Dim ReturnValue As String = String.Empty
+        For item As Integer = 0 To List.Count - 1 Step 1
+            If List(item).Contains(" ") Then
+                If List(item).EndsWith("""") Then List(item) = List(item).Substring(0, List(item).Length - 1)
+                List(item) = String.Format("'{0}'", List(item))
+            End If
+            ReturnValue &= List(item) & " "
+        Next
+        Return ReturnValue
+    End Function
+End Module
