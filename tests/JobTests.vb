@@ -15,7 +15,7 @@ Public Class JobTests
 
     ''' <summary>
     ''' Runs the program; when WindowName is given, waits for a window of that name and presses
-    ''' Enter to close it. Returns the exit code.
+    ''' Enter until the program exits. Returns the exit code.
     ''' </summary>
     Private Function RunProgram(ByVal Arguments As String, Optional ByVal WindowName As String = Nothing) As Integer
         Dim Exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PowershellRunner.exe")
@@ -24,9 +24,16 @@ Public Class JobTests
                 Using Search As Process = Process.Start("xdotool", "search --sync --onlyvisible --name """ & WindowName & """")
                     Assert.True(Search.WaitForExit(60000), "no window " & WindowName)
                 End Using
-                Process.Start("xdotool", "key Return").WaitForExit()
+                ' A key pressed before the window takes the focus is lost, so press until it closes.
+                For Press As Integer = 1 To 30
+                    Process.Start("xdotool", "key Return").WaitForExit()
+                    If Program.WaitForExit(1000) Then Exit For
+                Next
             End If
-            If Not Program.WaitForExit(60000) Then Program.Kill()
+            If Not Program.WaitForExit(60000) Then
+                Program.Kill()
+                Program.WaitForExit()
+            End If
             Return Program.ExitCode
         End Using
     End Function
