@@ -13,17 +13,19 @@ Module Utility
         Return If(ReturnExecutionPath, CmdLine, Nothing)
     End Function
     ''' <summary>
-    ''' Rewrites List in place. Item 0, the script or the whole ScriptData, is left as it is; later
-    ''' items with spaces are wrapped in single quotes so PowerShell keeps them as one token. A
-    ''' trailing double quote is dropped from such an item because a quoted path ending in \"
-    ''' leaves a literal quote in the parsed argument. The result ends with a space.
+    ''' Rewrites List in place. Item 0 is the whole ScriptData and is left as it is, unless it
+    ''' names an existing script file. Items with spaces, other than ScriptData, are wrapped in
+    ''' single quotes, with their own single quotes doubled, so PowerShell keeps them as one token;
+    ''' a quoted script is run through PowerShell's call operator. A trailing double quote is
+    ''' dropped from such an item because a quoted path ending in \" leaves a literal quote in
+    ''' the parsed argument. The result ends with a space.
     ''' </summary>
     Function ConvertArgsListToString(ByRef List As List(Of String)) As String
         Dim ReturnValue As String = String.Empty
         For item As Integer = 0 To List.Count - 1 Step 1
-            If item > 0 AndAlso List(item).Contains(" ") Then
+            If (item > 0 OrElse IO.File.Exists(List(item))) AndAlso List(item).Contains(" ") Then
                 If List(item).EndsWith("""") Then List(item) = List(item).Substring(0, List(item).Length - 1)
-                List(item) = String.Format("'{0}'", List(item))
+                List(item) = String.Format(If(item = 0, "& '{0}'", "'{0}'"), List(item).Replace("'", "''"))
             End If
             ReturnValue &= List(item) & " "
         Next

@@ -10,6 +10,7 @@ Public Class JobTests
 
     Public Sub New()
         IO.File.WriteAllText(IO.Path.Combine(Folder, "job.ps1"), "param([string]$Name, [int]$Count, [switch]$Loud)" & vbLf & """$Name|$Count|$Loud"" | Set-Content out.txt")
+        IO.File.Copy(IO.Path.Combine(Folder, "job.ps1"), IO.Path.Combine(Folder, "my job.ps1"))
         IO.File.WriteAllText(IO.Path.Combine(Folder, "throws.ps1"), "throw 'script failed'")
     End Sub
 
@@ -42,6 +43,8 @@ Public Class JobTests
     Public Sub RunsScriptWithItsParameters()
         Assert.Equal(0, RunProgram("./job.ps1 -Name ""a b"" -Count 3 -Loud"))
         Assert.Equal("a b|3|True", IO.File.ReadAllText(IO.Path.Combine(Folder, "out.txt")).Trim())
+        Assert.Equal(0, RunProgram("""./my job.ps1"" -Name ""Bob's files"""))
+        Assert.Equal("Bob's files|0|False", IO.File.ReadAllText(IO.Path.Combine(Folder, "out.txt")).Trim())
     End Sub
 
     <Fact>
