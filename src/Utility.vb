@@ -6,11 +6,10 @@ Module Utility
     Function GetCommandLineArgsAsList(ByVal ArgList As List(Of String), _
                                       Optional ByVal RemoveExecutionPath As Boolean = False, _
                                       Optional ByVal ReturnExecutionPath As Boolean = False) As String
-        Dim CmdLine As String = System.Environment.CommandLine
         ArgList.AddRange(System.Environment.GetCommandLineArgs())
-        CmdLine = ArgList(0)
+        Dim ExecutionPath As String = ArgList(0)
         If RemoveExecutionPath Then ArgList.RemoveAt(0)
-        Return If(ReturnExecutionPath, CmdLine, Nothing)
+        Return If(ReturnExecutionPath, ExecutionPath, Nothing)
     End Function
     ''' <summary>
     ''' Rewrites List in place. Item 0 is the whole ScriptData and is left as it is, unless it
