@@ -1,21 +1,21 @@
 Public Class FrmAbout
-    Public Overloads Property ShowVersionSegments As Integer = 2
+    Public Property ShowVersionSegments As Integer = 2
     Private Sub BtnOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnOK.Click
         Me.Close()
     End Sub
     Private Sub FrmAbout_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim AppInfo1 As New AppInfo
-        Me.Text = "About " & AppInfo1.Name
+        Dim AppInfo As New AppInfo
+        Me.Text = "About " & AppInfo.Name
         Me.Icon = IconTools.GetEmbeddedIcon("PowershellRunner.Info_Black_Rim.ico", New Size(16, 16))
-        Me.LblFileName.Text = AppInfo1.Name
-        Me.LblTitle.Text = AppInfo1.Title
-        Me.LblProduct.Text = AppInfo1.Product : Me.LblProduct.Visible = Me.LblProduct.Text.Length > 0
-        Me.LblVersion.Text = AppInfo1.GetVersion(ShowVersionSegments)
-        Me.LblCopyright.Text = AppInfo1.Copyright
-        Me.LblTrademark.Text = AppInfo1.Trademark : Me.LblTrademark.Visible = Me.LblTrademark.Text.Length > 0
+        Me.LblFileName.Text = AppInfo.Name
+        Me.LblTitle.Text = AppInfo.Title
+        Me.LblProduct.Text = AppInfo.Product : Me.LblProduct.Visible = Me.LblProduct.Text.Length > 0
+        Me.LblVersion.Text = AppInfo.GetVersion(ShowVersionSegments)
+        Me.LblCopyright.Text = AppInfo.Copyright
+        Me.LblTrademark.Text = AppInfo.Trademark : Me.LblTrademark.Visible = Me.LblTrademark.Text.Length > 0
         ' Text set by the caller before the form loads is kept; AppInfo comments fill it only when
         ' it is empty.
-        If Me.TxtComments.Text.Length = 0 Then Me.TxtComments.Text = AppInfo1.Comments
+        If Me.TxtComments.Text.Length = 0 Then Me.TxtComments.Text = AppInfo.Comments
         Me.TxtComments.Visible = Me.TxtComments.Text.Length > 0
 
         'Adjust Form Layout Based on Visible AppInfo....
