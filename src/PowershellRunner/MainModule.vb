@@ -81,13 +81,13 @@ Module MainModule
 
             Dim RunSpace As System.Management.Automation.Runspaces.Runspace = System.Management.Automation.Runspaces.RunspaceFactory.CreateRunspace
             RunSpace.Open()
-            Dim RunSpaceInstance As System.Management.Automation.Runspaces.Pipeline = RunSpace.CreatePipeline
+            Dim Pipeline As System.Management.Automation.Runspaces.Pipeline = RunSpace.CreatePipeline
             ' The whole line is parsed as PowerShell source, with the first word taken as the
             ' script to run.
-            RunSpaceInstance.Commands.AddScript(CLine)
+            Pipeline.Commands.AddScript(CLine)
             ' Output is discarded; only errors raised as exceptions reach the Catch and set exit
             ' code 1.
-            RunSpaceInstance.Invoke()
+            Pipeline.Invoke()
             RunSpace.Close()
             Environment.Exit(0)
         Catch ex As Exception
